@@ -110,7 +110,7 @@ Partial Public Class メニュー
         For i = 0 To i_max - 1
             If ファイル選択リスト.Rows(i).Cells(0).Value = True Then
                 w_ファイル名 = ファイル選択リスト.Rows(i).Cells(1).Value
-                w_moji = w_ファイル名
+                w_moji = IO.Path.GetFileName(w_ファイル名)
                 ' Starting at 1 makes the loop run at least once. Each pass drops everything up to
                 ' the next "\", so only the file name is left.
                 w_pos = 1

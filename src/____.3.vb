@@ -234,8 +234,8 @@ Partial Public Class メニュー
                     ob_進入角 = "90"
                 Case 102 To 112
                     ob_進入角 = "102"
-                Case 119 To 123
-                    ob_進入角 = "119"
+                Case 113 To 123
+                    ob_進入角 = "113"
                 Case 124 To 134
                     ob_進入角 = "124"
                 Case 135 To 146
@@ -393,6 +393,7 @@ Partial Public Class メニュー
         & Environment.NewLine _
         , "Gorilla tool", MessageBoxButtons.OK, MessageBoxIcon.Information)
         ctrl = "off"
+        i_max = 0
         オービス地点名.Text = ""
         オービスタイプ.Text = ""
         進入角.Text = ""

@@ -59,7 +59,7 @@ Partial Public Class メニュー
             If ルートファイル選択リスト.Rows(i).Cells(0).Value = True Then
                 w_ファイル名 = ルートファイル選択リスト.Rows(i).Cells(1).Value
                 '>>> 出力ファイル名を定義する
-                w_moji = w_ファイル名
+                w_moji = IO.Path.GetFileName(w_ファイル名)
                 ' Starting at 1 makes the loop run at least once. Each pass cuts up to and
                 ' including the first backslash, so "C:\a\b\route.csv" ends as "route.csv".
                 w_pos = 1
@@ -104,8 +104,8 @@ Partial Public Class メニュー
                               Environment.NewLine & Environment.NewLine, "Gorilla tool", _
         MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
 
-        入力フォルダ.Text = ""
-        出力先フォルダ.Text = ""
+        ルート入力フォルダ.Text = ""
+        ルート出力先フォルダ.Text = ""
         ルートファイル選択リスト.DataSource = Nothing
         ' Lets ルート登録終了 close without asking once an output has been made.
         sd_out = "出力済み"
