@@ -4,15 +4,13 @@
 Public Class お待ち下さいForm
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents お待ち下さい As System.Windows.Forms.Label
-
     Public Sub New()
-        Me.お待ち下さい = New System.Windows.Forms.Label()
-        Me.お待ち下さい.AutoSize = True
-        Me.お待ち下さい.Location = New System.Drawing.Point(24, 24)
-        Me.お待ち下さい.Text = "処理中です。しばらくお待ち下さい。"
+        Dim お待ち下さい As New System.Windows.Forms.Label()
+        お待ち下さい.AutoSize = True
+        お待ち下さい.Location = New System.Drawing.Point(24, 24)
+        お待ち下さい.Text = "処理中です。しばらくお待ち下さい。"
         Me.ClientSize = New System.Drawing.Size(320, 72)
-        Me.Controls.Add(Me.お待ち下さい)
+        Me.Controls.Add(お待ち下さい)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.ControlBox = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
