@@ -37,7 +37,8 @@ Partial Public Class メニュー
     Private Sub すべてチェックする_Click(sender As Object, e As EventArgs) Handles すべてチェックする.Click
 
         ' i_max holds the row count set when a list was last loaded. Both tabs share it, and a tab
-        ' change resets it to 0, so these loops do nothing until a folder is chosen again.
+        ' change or an export that empties the list resets it to 0, so these loops do nothing until
+        ' a folder is chosen again.
         For i = 0 To i_max - 1
             ファイル選択リスト.Rows(i).Cells(0).Value = True
         Next
@@ -151,6 +152,7 @@ Partial Public Class メニュー
         sd_out = "出力済み"
 
         ファイル選択リスト.DataSource = Nothing
+        i_max = 0
 
     End Sub
 

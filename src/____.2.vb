@@ -32,10 +32,16 @@ ss:
         '緯度経度　分割
         w_len = w_google緯度経度.Length
         ' The text before the first comma is taken as latitude, and everything after it as
-        ' longitude.
+        ' longitude. With no comma the whole text is the latitude and the longitude is empty, so
+        ' the checks below report it.
         w_pos = w_google緯度経度.IndexOf(",")
-        w_google緯度 = w_google緯度経度.Substring(0, w_pos)
-        w_google経度 = w_google緯度経度.Substring(w_pos + 1, w_len - w_pos - 1)
+        If w_pos < 0 Then
+            w_google緯度 = w_google緯度経度
+            w_google経度 = ""
+        Else
+            w_google緯度 = w_google緯度経度.Substring(0, w_pos)
+            w_google経度 = w_google緯度経度.Substring(w_pos + 1, w_len - w_pos - 1)
+        End If
 
         If Decimal.TryParse(w_google緯度, w_緯度wgs84) = False Then
             ret = MessageBox.Show("数値以外が含まれています。　　　　　　　　　　　　　　" & Environment.NewLine & Environment.NewLine _
@@ -168,11 +174,13 @@ ss2:
 
         i_max = i_max + 1
 
-        ' i_max is counted up before this check, so the limit allows rows 1 to 1000 in one batch.
+        ' i_max is counted up before this check, so the limit allows rows 1 to 1000 in one batch. A
+        ' refused row takes its count back.
         If i_max > 1000 Then
             ret = MessageBox.Show("一度にこれ以上登録できません。　　　　　　　　" & Environment.NewLine & Environment.NewLine _
                                   & "一度［csv作成］し、その後登録を継続してください。　　　　　" & Environment.NewLine, _
                                   "Gorilla tool", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            i_max = i_max - 1
             Exit Sub
         End If
 

@@ -77,10 +77,16 @@ Partial Public Class メニュー
         w_len = w_google緯度経度.Length
         ' The input must be "latitude,longitude", split at the first comma. For example,
         ' "35.6812,139.7671" gives "35.6812" and "139.7671". A space after the comma is accepted
-        ' by Decimal.TryParse.
+        ' by Decimal.TryParse. With no comma the whole text is the latitude and the longitude is
+        ' empty, so the checks below report it.
         w_pos = w_google緯度経度.IndexOf(",")
-        w_google緯度 = w_google緯度経度.Substring(0, w_pos)
-        w_google経度 = w_google緯度経度.Substring(w_pos + 1, w_len - w_pos - 1)
+        If w_pos < 0 Then
+            w_google緯度 = w_google緯度経度
+            w_google経度 = ""
+        Else
+            w_google緯度 = w_google緯度経度.Substring(0, w_pos)
+            w_google経度 = w_google緯度経度.Substring(w_pos + 1, w_len - w_pos - 1)
+        End If
         If (Decimal.TryParse(w_google緯度, w_緯度wgs84) = False) Then
             ret = MessageBox.Show("数値以外が含まれています。　　　　　　　　　　　　　　" & Environment.NewLine _
             & Environment.NewLine & "Googleの緯度データを確認して下さい。　　　　" & Environment.NewLine _
@@ -184,12 +190,13 @@ Partial Public Class メニュー
         w_経度 = (w_google度 & "度" & w_google分 & "分" & w_google秒)
 
         ' The count is raised before the check, and at most 1000 rows are stored per batch. Rows
-        ' start at index 1.
+        ' start at index 1. A refused row takes its count back.
         i_max = i_max + 1
         If (i_max > 1000) Then
             ret = MessageBox.Show("一度にこれ以上登録できません。　　　　　　　　" & Environment.NewLine _
             & Environment.NewLine & "一度［csv作成］し、その後登録を継続してください。　　　　　" & Environment.NewLine _
             , "Gorilla tool", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            i_max = i_max - 1
             Exit Sub
         Else
             '       道路に方向が含まれていない場合

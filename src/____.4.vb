@@ -107,6 +107,7 @@ Partial Public Class メニュー
         ルート入力フォルダ.Text = ""
         ルート出力先フォルダ.Text = ""
         ルートファイル選択リスト.DataSource = Nothing
+        i_max = 0
         ' Lets ルート登録終了 close without asking once an output has been made.
         sd_out = "出力済み"
     End Sub

@@ -64,6 +64,8 @@ Public Class SDカードTests
             Assert.Contains("<category>駅</category>", poi)
             Assert.Equal("", w.Form.入力フォルダ.Text)
             Assert.Equal("出力済み", sd_out)
+            w.押す(w.Form.すべてチェックする)
+            w.押す(w.Form.すべてチェックを外す)
         End Using
     End Sub
 

@@ -61,6 +61,7 @@ Public Class オービスTests
     <InlineData("緯度経度", "", "緯度経度を入力して下さい。")>
     <InlineData("緯度経度", "北緯35,139.7671", "Googleの緯度データを確認して下さい。")>
     <InlineData("緯度経度", "35.6812,東経139", "Googleの経度データを確認して下さい。")>
+    <InlineData("緯度経度", "35.6812 139.7671", "Googleの緯度データを確認して下さい。")>
     <InlineData("道路名", "", "道路名を入力して下さい。")>
     <InlineData("地点名", "", "地点名を入力して下さい。")>
     <InlineData("方向", "", "上り、下り の方向を設定して下さい。")>
@@ -83,6 +84,18 @@ Public Class オービスTests
             w.押す(w.Form.オービス登録)
             Assert.Contains(message, w.最後)
             Assert.Equal(0, i_max)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub 千件を超える登録は数えない()
+        Using w As New 画面(1)
+            ' The count a thousand registrations leave.
+            i_max = 1000
+            入力(w)
+            w.押す(w.Form.オービス登録)
+            Assert.Contains("一度にこれ以上登録できません。", w.最後)
+            Assert.Equal(1000, i_max)
         End Using
     End Sub
 

@@ -60,6 +60,8 @@ Public Class ルートTests
             Assert.Contains("<nb>short</nb>", other)
             Assert.Equal("", w.Form.ルート入力フォルダ.Text)
             Assert.Equal("", w.Form.ルート出力先フォルダ.Text)
+            w.押す(w.Form.ルートすべてチェックする)
+            w.押す(w.Form.ルートすべてチェックを外す)
             w.押す(w.Form.ルートSDメモリカード出力)
             Assert.Contains("入力フォルダを指定して下さい。", w.最後)
         End Using

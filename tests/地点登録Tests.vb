@@ -44,12 +44,25 @@ Public Class 地点登録Tests
     <InlineData("35.6812, 139.7671", "", "地点名を入力して下さい。")>
     <InlineData("北緯35.6812, 139.7671", "東京駅", "緯度データを確認して下さい。")>
     <InlineData("35.6812, 東経139.7671", "東京駅", "経度データを確認して下さい。")>
+    <InlineData("35.6812 139.7671", "東京駅", "緯度データを確認して下さい。")>
     Public Sub 入力に誤りがあれば登録しない(google As String, name As String, message As String)
         Using w As New 画面(0)
             入力(w, google, name)
             w.押す(w.Form.登録)
             Assert.Contains(message, w.最後)
             Assert.Equal(0, i_max)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub 千件を超える登録は数えない()
+        Using w As New 画面(0)
+            ' The count a thousand registrations leave.
+            i_max = 1000
+            入力(w, "35.6812, 139.7671", "東京駅")
+            w.押す(w.Form.登録)
+            Assert.Contains("一度にこれ以上登録できません。", w.最後)
+            Assert.Equal(1000, i_max)
         End Using
     End Sub
 
