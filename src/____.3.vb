@@ -63,6 +63,13 @@ Partial Public Class メニュー
             進入角.Focus()
             Exit Sub
         End If
+        ' The sectors below cover 0 to 359 only.
+        If (w_進入角 < 0 Or w_進入角 > 359) Then
+            ret = MessageBox.Show("進入角は０～３５９で入力して下さい。　　　　　　　　" & Environment.NewLine _
+            & Environment.NewLine, "Gorilla tool", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            進入角.Focus()
+            Exit Sub
+        End If
 
         If (有料道路.Checked = False And 一般道路.Checked = False) Then
             ret = MessageBox.Show("道路種別を選択して下さい。　　　　　　　　" & Environment.NewLine _
@@ -379,13 +386,14 @@ Partial Public Class メニュー
             buffer = ""
             buffer = buffer & orbis(x, 1) & ","
             w_道路名 = orbis(x, 2)
-            w_道路名 = w_道路名.Replace(" ", "")
+            w_道路名 = w_道路名.Replace(" ", "").Replace(",", "-")
             buffer = buffer & w_道路名 & ","
             buffer = buffer & orbis(x, 3) & ","
             w_地点名 = orbis(x, 4)
             ' The location name is narrowed only when written, so the confirmation shown at
-            ' registration displays it as typed.
-            w_地点名 = StrConv(w_地点名, VbStrConv.Narrow, 0)
+            ' registration displays it as typed. Commas become hyphens, as on the spot tab, so the
+            ' columns do not shift.
+            w_地点名 = StrConv(w_地点名, VbStrConv.Narrow, 0).Replace(",", "-")
             buffer = buffer & w_地点名 & ","
             buffer = buffer & orbis(x, 5) & ","
             buffer = buffer & orbis(x, 6) & ","

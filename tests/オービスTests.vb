@@ -68,6 +68,7 @@ Public Class オービスTests
     <InlineData("タイプ", "", "オービスタイプを入力して下さい。")>
     <InlineData("進入角", "", "進入角を入力して下さい。")>
     <InlineData("進入角", "北", "進入角に数値以外が含まれています。")>
+    <InlineData("進入角", "360", "進入角は０～３５９で入力して下さい。")>
     <InlineData("道路種別", "", "道路種別を選択して下さい。")>
     Public Sub 欠けたか数値でない項目があれば登録しない(field As String, value As String, message As String)
         Using w As New 画面(1)
@@ -108,13 +109,13 @@ Public Class オービスTests
             w.押す(w.Form.オービスcsv作成, "Yes", file, "OK", "OK")
             Assert.Equal("Myorbis_spot.csv", w.Form.オービス出力ファイル名.Text)
             入力(w, road:="県道（上り）")
-            w.Form.オービス地点名.Text = "ｼﾅｶﾞﾜ"
+            w.Form.オービス地点名.Text = "シナガワ，北"
             w.押す(w.Form.オービス登録)
             w.押す(w.Form.オービスcsv作成, file, "OK", "OK")
             Dim lines = System.IO.File.ReadAllLines(file, Encoding.GetEncoding(932))
             Assert.Equal(2, lines.Length)
             Assert.StartsWith("1,国道1号,上り,品川,Hシステム,113,有料道路,35度40分40.67", lines(0))
-            Assert.StartsWith("1,県道(上り),上り,ｼﾅｶﾞﾜ,", lines(1))
+            Assert.StartsWith("1,県道(上り),上り,ｼﾅｶﾞﾜ-北,Hシステム,", lines(1))
             w.押す(w.Form.オービスcsv作成)
             Assert.Contains("先に地点登録して下さい。", w.最後)
         End Using
