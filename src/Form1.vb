@@ -285,7 +285,7 @@ Partial Public Class メニュー
                     sw.WriteLine(buffer)
                     buffer = "          <name style=""formal"">"
                     sw.WriteLine(buffer)
-                    buffer = "            <nb>" & ex_スポット名 & "</nb>"
+                    buffer = "            <nb>" & XML文字(ex_スポット名) & "</nb>"
                     sw.WriteLine(buffer)
                     buffer = "          </name>"
                     sw.WriteLine(buffer)
@@ -308,13 +308,13 @@ Partial Public Class メニュー
                     buffer = "      </name>"
                     sw.WriteLine(buffer)
                     ' With no "@@" in the memo the tel is empty and the contact reads just "tel:".
-                    buffer = "      <contact href=""tel:"">tel:" & ex_tel & "</contact>"
+                    buffer = "      <contact href=""tel:"">tel:" & XML文字(ex_tel) & "</contact>"
                     sw.WriteLine(buffer)
-                    buffer = "      <note attr=""address"">" & ex_住所 & "</note>"
+                    buffer = "      <note attr=""address"">" & XML文字(ex_住所) & "</note>"
                     sw.WriteLine(buffer)
-                    buffer = "      <note attr=""comment"">" & ex_メモ & "</note>"
+                    buffer = "      <note attr=""comment"">" & XML文字(ex_メモ) & "</note>"
                     sw.WriteLine(buffer)
-                    buffer = "      <category>" & ex_カテゴリ名 & "</category>"
+                    buffer = "      <category>" & XML文字(ex_カテゴリ名) & "</category>"
                     sw.WriteLine(buffer)
                     buffer = "      <mate href=""""></mate>"
                     sw.WriteLine(buffer)
@@ -375,9 +375,9 @@ Partial Public Class メニュー
                     ' direction goes in brackets, so road "R1", direction "下" and spot "X" give
                     ' "R1(下)X".
                     If 方向有無(ob_道路名) = "有り" Then
-                        buffer = "            <nb>" & ob_道路名 & ob_地点名 & "</nb>"
+                        buffer = "            <nb>" & XML文字(ob_道路名 & ob_地点名) & "</nb>"
                     Else
-                        buffer = "            <nb>" & ob_道路名 & "(" & ob_方向 & ")" & ob_地点名 & "</nb>"
+                        buffer = "            <nb>" & XML文字(ob_道路名 & "(" & ob_方向 & ")" & ob_地点名) & "</nb>"
                     End If
                     sw.WriteLine(buffer)
                     buffer = "          </name>"
@@ -397,16 +397,16 @@ Partial Public Class メニュー
                     buffer = "      <name style=""formal"">"
                     sw.WriteLine(buffer)
                     If 方向有無(ob_道路名) = "有り" Then
-                        buffer = "            <nb>" & ob_道路名 & ob_地点名 & "</nb>"
+                        buffer = "            <nb>" & XML文字(ob_道路名 & ob_地点名) & "</nb>"
                     Else
-                        buffer = "            <nb>" & ob_道路名 & "(" & ob_方向 & ")" & ob_地点名 & "</nb>"
+                        buffer = "            <nb>" & XML文字(ob_道路名 & "(" & ob_方向 & ")" & ob_地点名) & "</nb>"
                     End If
                     sw.WriteLine(buffer)
                     buffer = "      </name>"
                     sw.WriteLine(buffer)
                     buffer = "      <contact href=""tel:"">tel:</contact>"
                     sw.WriteLine(buffer)
-                    buffer = "      <note attr=""address"">" & ob_地点名 & "</note>"
+                    buffer = "      <note attr=""address"">" & XML文字(ob_地点名) & "</note>"
                     sw.WriteLine(buffer)
 
                     ' ob_方向 is replaced only after both name lines are written. The names
@@ -414,15 +414,15 @@ Partial Public Class メニュー
                     ' road name.
                     ob_方向 = 方向(ob_道路名)
                     w_moji = "方向：" & ob_方向 & " 種別：" & ob_タイプ & " 道路：" & ob_道路種別
-                    buffer = "      <note attr=""comment"">" & w_moji & "</note>"
+                    buffer = "      <note attr=""comment"">" & XML文字(w_moji) & "</note>"
                     sw.WriteLine(buffer)
-                    buffer = "      <note attr=""orvis-sys"">" & ob_タイプ & "</note>"
+                    buffer = "      <note attr=""orvis-sys"">" & XML文字(ob_タイプ) & "</note>"
                     sw.WriteLine(buffer)
                     buffer = "      <note attr=""orvis-dir"">" & ob_進入角 & "</note>"
                     sw.WriteLine(buffer)
                     buffer = "      <note attr=""orvis-type"">" & ob_道路種別 & "</note>"
                     sw.WriteLine(buffer)
-                    buffer = "      <category>" & ex_カテゴリ名 & "</category>"
+                    buffer = "      <category>" & XML文字(ex_カテゴリ名) & "</category>"
                     sw.WriteLine(buffer)
                     buffer = "      <mate href=""""></mate>"
                     sw.WriteLine(buffer)

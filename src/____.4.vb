@@ -231,7 +231,7 @@ Partial Public Class メニュー
                 context.WriteLine(buffer)
                 buffer = "      <name>"
                 context.WriteLine(buffer)
-                buffer = "        <nb>" + ex_カテゴリ名 + "</nb>"
+                buffer = "        <nb>" + XML文字(ex_カテゴリ名) + "</nb>"
                 context.WriteLine(buffer)
                 buffer = "      </name>"
                 context.WriteLine(buffer)
@@ -281,7 +281,7 @@ Partial Public Class メニュー
                 context.WriteLine(buffer)
                 buffer = "              <name style=" + Chr(34) + "formal" + Chr(34) + ">"
                 context.WriteLine(buffer)
-                buffer = "                <nb>" + ex_スポット名 + "</nb>"
+                buffer = "                <nb>" + XML文字(ex_スポット名) + "</nb>"
                 context.WriteLine(buffer)
                 buffer = "              </name>"
                 context.WriteLine(buffer)
@@ -296,7 +296,7 @@ Partial Public Class メニュー
                 context.WriteLine(buffer)
                 buffer = "              <name style=" + Chr(34) + "formal" + Chr(34) + ">"
                 context.WriteLine(buffer)
-                buffer = "                <nb>" + ex_スポット名 + "</nb>"
+                buffer = "                <nb>" + XML文字(ex_スポット名) + "</nb>"
                 context.WriteLine(buffer)
                 buffer = "              </name>"
                 context.WriteLine(buffer)

@@ -127,6 +127,14 @@ Module 共通処理
     End Function
 
     ''' <summary>
+    ''' Writes &amp;, &lt; and &gt; as entity references, so names and memos keep the .poi and route
+    ''' files well-formed XML.
+    ''' </summary>
+    Public Function XML文字(ByVal wk_文字 As String) As String
+        Return (wk_文字 & "").Replace("&", "&amp;").Replace("<", "&lt;").Replace(">", "&gt;")
+    End Function
+
+    ''' <summary>
     ''' Every line counts, header and blank lines included; an empty file gives 0.
     ''' </summary>
     Public Function csvファイル件数(ByVal filePath As String) As Decimal

@@ -69,6 +69,24 @@ Public Class SDカードTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub 名前やメモの記号もXMLとして読める()
+        Using w As New 画面(2)
+            w.書く("in/spots.csv", "A&B<駅>", "0,東京&駅,03@@<丸の内>==千代田区&,35度40分40.67,139度46分13.17",
+                   "1,国道1号,上り,品川&大井,H&Lシステム,113,有料道路,35度37分,139度44分")
+            Dim output = 選ぶ(w)
+            w.押す(w.Form.SDメモリカード出力)
+            Dim poi As New Xml.XmlDocument()
+            poi.Load(Path.Combine(output, "spots.poi"))
+            Dim texts = Function(xpath As String) poi.SelectNodes(xpath).Cast(Of Xml.XmlNode)().Select(Function(n) n.InnerText).ToArray()
+            Assert.Equal({"東京&駅", "国道1号(上り)品川&大井"}, texts("//point//nb"))
+            Assert.Equal({"千代田区&", "品川&大井"}, texts("//note[@attr='address']"))
+            Assert.Equal("<丸の内>", texts("//note[@attr='comment']")(0))
+            Assert.Equal({"H&Lシステム"}, texts("//note[@attr='orvis-sys']"))
+            Assert.Equal({"A&B<駅>", "A&B<駅>"}, texts("//category"))
+        End Using
+    End Sub
+
     <Theory>
     <InlineData("03@@丸の内", "03", "", "丸の内")>
     <InlineData("丸の内==千代田区", "", "千代田区", "丸の内")>

@@ -67,6 +67,18 @@ Public Class ルートTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub 名前の記号もXMLとして読める()
+        Using w As New 画面(3)
+            w.書く("in/r.txt", "東京<巡り>&", "0,A&B,メモ,35度40分1,139度46分1")
+            Dim output = 選ぶ(w)
+            w.押す(w.Form.ルートSDメモリカード出力)
+            Dim xml As New Xml.XmlDocument()
+            xml.Load(Path.Combine(output, "r.xml"))
+            Assert.Equal({"東京<巡り>&", "", "A&B"}, xml.SelectNodes("//nb").Cast(Of Xml.XmlNode)().Select(Function(n) n.InnerText).ToArray())
+        End Using
+    End Sub
+
     <Theory>
     <InlineData(7, False)>
     <InlineData(8, True)>
