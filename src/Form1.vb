@@ -115,7 +115,7 @@ Partial Public Class メニュー
                 ' Starting at 1 makes the loop run at least once. Each pass drops everything up to
                 ' the next "\", so only the file name is left.
                 w_pos = 1
-                While w_pos > 0
+                While w_pos >= 0
                     w_len = w_moji.Length
                     w_pos = w_moji.IndexOf("\")
                     '\の位置を先頭からwk転置にセット

@@ -249,6 +249,7 @@ ss2:
 
         '表示初期化
         google緯度経度.Text = ""
+        mapfan緯度経度.Text = ""
         地点名.Text = ""
         メモ.Text = ""
         tel.Text = ""

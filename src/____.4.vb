@@ -63,7 +63,7 @@ Partial Public Class メニュー
                 ' Starting at 1 makes the loop run at least once. Each pass cuts up to and
                 ' including the first backslash, so "C:\a\b\route.csv" ends as "route.csv".
                 w_pos = 1
-                Do While w_pos > 0
+                Do While w_pos >= 0
                     w_len = w_moji.Length
                     w_pos = w_moji.IndexOf("\")
                     If w_pos >= 0 Then
