@@ -163,15 +163,10 @@ Partial Public Class メニュー
     ''' speed camera.
     ''' </summary>
     Private Sub csvファイルを読む()
-        '読み込んだデータを蓄積するListを作成
-        Dim al As New ArrayList
-
         '読み込み処理--------------------------------------------------
-        '読み込むファイル名を指定
         'RFC 4180形式
-        Dim filePath As String = w_ファイル名
         'TextFieldParserオブジェクトを作成する
-        Dim tp As New TextFieldParser(filePath, System.Text.Encoding.GetEncoding(932))
+        Dim tp As New TextFieldParser(w_ファイル名, System.Text.Encoding.GetEncoding(932))
         'フィールドが文字で区切られているとする
         tp.TextFieldType = FieldType.Delimited
         'フィールドを区切る文字を,であるとする
@@ -191,7 +186,6 @@ Partial Public Class メニュー
         ' just before the first spot or camera row. A file with no such rows gets only the closing
         ' </poix_ex>.
         ctrl = "off"
-        Dim wk_S As String = ""
 
         'フィールドが終わりまで読み込む
         While Not tp.EndOfData
@@ -201,11 +195,7 @@ Partial Public Class メニュー
             '-------------------------------
             If ex_識別用 <> "0" And ex_識別用 <> "1" Then
                 ex_カテゴリ名 = row(0)
-                wk_S = "on"
             Else
-                If wk_S <> "on" Then
-                    wk_S = ""
-                End If
                 If ex_識別用 = "0" Then
                     'スポット名
                     ex_スポット名 = row(1)
@@ -461,8 +451,6 @@ Partial Public Class メニュー
     ''' confirmation again. It also resets the row count and the header state.
     ''' </summary>
     Private Sub Tab_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Tab.SelectedIndexChanged
-        Dim ii As Integer = i_max
-
         google緯度経度.Text = ""
         地点名.Text = ""
         ob_google緯度経度.Text = ""
@@ -502,10 +490,7 @@ Partial Public Class メニュー
         End If
         fbd.Dispose()
         '選択したフォルダを設定する
-        w_ディレクトリ名 = w_ディレクトリ名
         ルート入力フォルダ.Text = w_ディレクトリ名
-
-        Dim str_message As String = String.Empty
 
         Dim dt As DataTable = New DataTable()
         Dim dr As DataRow

@@ -462,9 +462,7 @@ Partial Public Class メニュー
         'フォルダ参照ダイアログボックス開放
         dlgFolder.Dispose()
 
-        w_ディレクトリ名 = w_ディレクトリ名
         入力フォルダ.Text = w_ディレクトリ名
-        Dim fileInfo As String = String.Empty
 
         '一覧の作成
         Dim table As New DataTable

@@ -1,8 +1,6 @@
 Partial Public Class メニュー
     Inherits System.Windows.Forms.Form
 
-    'Windows フォーム デザイナで必要です。
-
     Private Sub ルートSDメモリカード出力_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ルートSDメモリカード出力.Click
         '>>>入力エラーチェック
         If ルート入力フォルダ.Text = "" Then
@@ -135,11 +133,9 @@ Partial Public Class メニュー
     ''' may change ex_カテゴリ名.
     ''' </summary>
     Private Sub ルートcsvファイルを読む()
-        Dim lines As New ArrayList()
-        Dim FILENAME As String = w_ファイル名
         ' Code page 932 is Shift_JIS. It matches the encoding named in the XML declaration written
         ' below.
-        Dim parser As New Microsoft.VisualBasic.FileIO.TextFieldParser(FILENAME, _
+        Dim parser As New Microsoft.VisualBasic.FileIO.TextFieldParser(w_ファイル名, _
             System.Text.Encoding.GetEncoding(932))
 
         '区切り文字はコンマ
@@ -158,8 +154,6 @@ Partial Public Class メニュー
         ' waypoint writes them, and later waypoints add only a pos element.
         ctrl = "off"
         '>>>Line Sequential File Read Start
-        Dim w_ret As String
-        w_ret = ""
         ex_経由地数 = 0
         Do While Not parser.EndOfData()
             ' Every row must have at least five fields, because T(4) is read unconditionally. A
@@ -172,11 +166,7 @@ Partial Public Class メニュー
             ' since the header is written once.
             If Not ex_識別用 = "0" And Not ex_識別用 = "1" Then
                 ex_カテゴリ名 = T(0)
-                w_ret = "on"
                 Continue Do
-            End If
-            If Not w_ret = "on" Then
-                w_ret = ""
             End If
 
             ex_スポット名 = T(1)

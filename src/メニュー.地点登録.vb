@@ -18,7 +18,6 @@ Partial Public Class メニュー
             Exit Sub
         End If
 
-ss:
         '緯度経度　変換
         If google緯度経度.Text <> "" Then
             w_google緯度経度 = google緯度経度.Text
@@ -126,7 +125,6 @@ ss:
         w_緯度 = w_緯度tokyo.ToString
         w_経度 = w_経度tokyo.ToString
 
-ss2:
         '緯度変換　30.888199999931 → 30度53分17.519999755231秒
         w_len = Len(w_緯度)
         ' InStr is 1-based, so w_pos - 1 is the count of whole-degree characters. Digits after the
