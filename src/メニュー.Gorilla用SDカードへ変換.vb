@@ -437,9 +437,8 @@ Partial Public Class メニュー
 
         If sd_out = "" Then
             ret = MessageBox.Show("まだ、SDメモリーカードに出力していません。　　　　　　　　　　" & Environment.NewLine & "出力せずに終了しても良いですか？　　　　" & Environment.NewLine, "Gorilla tool", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2)
-            ' 7 is DialogResult.No. No is also the default button, so pressing Enter cancels the
-            ' quit.
-            If ret = 7 Then
+            ' No is the default button, so pressing Enter cancels the quit.
+            If ret = DialogResult.No Then
                 Exit Sub
             End If
         End If

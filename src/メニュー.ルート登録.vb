@@ -187,7 +187,7 @@ Partial Public Class メニュー
             If ctrl = "off" Then
                 ctrl = "on"
 
-                buffer = "<?xml version=" & Chr(34) & "1.0" & Chr(34) & " encoding=" & Chr(34) & "Shift_JIS" & Chr(34) & "?>"
+                buffer = "<?xml version=" & ControlChars.Quote & "1.0" & ControlChars.Quote & " encoding=" & ControlChars.Quote & "Shift_JIS" & ControlChars.Quote & "?>"
 
                 context.WriteLine(buffer)
 
@@ -269,7 +269,7 @@ Partial Public Class メニュー
                 context.WriteLine(buffer)
                 buffer = "              <lat>" + ex_緯度 + "</lat>"
                 context.WriteLine(buffer)
-                buffer = "              <name style=" + Chr(34) + "formal" + Chr(34) + ">"
+                buffer = "              <name style=" + ControlChars.Quote + "formal" + ControlChars.Quote + ">"
                 context.WriteLine(buffer)
                 buffer = "                <nb>" + XML文字(ex_スポット名) + "</nb>"
                 context.WriteLine(buffer)
@@ -284,7 +284,7 @@ Partial Public Class メニュー
                 context.WriteLine(buffer)
                 buffer = "              <lat>" + ex_緯度 + "</lat>"
                 context.WriteLine(buffer)
-                buffer = "              <name style=" + Chr(34) + "formal" + Chr(34) + ">"
+                buffer = "              <name style=" + ControlChars.Quote + "formal" + ControlChars.Quote + ">"
                 context.WriteLine(buffer)
                 buffer = "                <nb>" + XML文字(ex_スポット名) + "</nb>"
                 context.WriteLine(buffer)
@@ -299,11 +299,11 @@ Partial Public Class メニュー
         context.WriteLine(buffer)
         buffer = "        </route>"
         context.WriteLine(buffer)
-        buffer = "        <note attr=" + Chr(34) + "schedule" + Chr(34) + "></note>"
+        buffer = "        <note attr=" + ControlChars.Quote + "schedule" + ControlChars.Quote + "></note>"
         context.WriteLine(buffer)
         buffer = "      </access>"
         context.WriteLine(buffer)
-        buffer = "      <contact href=" + Chr(34) + Chr(34) + "></contact>"
+        buffer = "      <contact href=" + ControlChars.Quote + ControlChars.Quote + "></contact>"
         context.WriteLine(buffer)
         buffer = "      <note></note>"
         context.WriteLine(buffer)

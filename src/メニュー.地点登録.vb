@@ -61,7 +61,7 @@ Partial Public Class メニュー
         '（３）　(X',Y',Z')から再び測地座標(B',L')を計算し，座標変換終了．
 
         '100 '　　DEGREES TO RADIAN 度からラジアンへの変換
-        pai = 3.14159265358979
+        pai = Math.PI
         w_緯度84_rad = pai / 180 * w_緯度wgs84
         w_経度84_rad = pai / 180 * w_経度wgs84
 

@@ -10,7 +10,7 @@ Module 共通処理
 
 
         '■■緯度経度[度形式]→[ラジアン形式]■■
-        pai = 3.14159265358979
+        pai = Math.PI
         w_緯度tokyo_rad = (pai / 180) * w_緯度tokyo
         w_経度tokyo_rad = (pai / 180) * w_経度tokyo
 
