@@ -381,7 +381,7 @@ Partial Public Class メニュー
         ' Code page 932 is Shift-JIS, the encoding of the navigation unit's CSV file.
         Dim enc As Encoding = Encoding.GetEncoding(932)
         Dim w_地点名, w_道路名 As String
-        Dim reader As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(fileName, True, enc)
+        Dim sw As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(fileName, True, enc)
         For x As Integer = 1 To i_max
             buffer = ""
             buffer = buffer & orbis(x, 1) & ","
@@ -400,9 +400,9 @@ Partial Public Class メニュー
             buffer = buffer & orbis(x, 7) & ","
             buffer = buffer & orbis(x, 8) & ","
             buffer = buffer & orbis(x, 9)
-            reader.WriteLine(buffer)
+            sw.WriteLine(buffer)
         Next
-        reader.Close()
+        sw.Close()
         ret = MessageBox.Show("ファイルに出力しました。　　　　　　　　　　　　" & Environment.NewLine _
         & Environment.NewLine & "出力先：" & fileName _
         & Environment.NewLine _

@@ -146,9 +146,9 @@ Partial Public Class メニュー
         'フィールドの前後にあるスペースを削除する
         parser.TrimWhiteSpace = True
 
-        Dim w_encド As System.Text.Encoding = System.Text.Encoding.GetEncoding(932)
+        Dim sjisEnc As System.Text.Encoding = System.Text.Encoding.GetEncoding(932)
         ' False overwrites any existing file of the same name instead of appending to it.
-        Dim context As System.IO.StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(w_出力ファイル名, False, w_encド)
+        Dim sw As System.IO.StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(w_出力ファイル名, False, sjisEnc)
 
         ' "off" means the XML header and route opening tags have not been written yet. The first
         ' waypoint writes them, and later waypoints add only a pos element.
@@ -156,25 +156,25 @@ Partial Public Class メニュー
         '>>>Line Sequential File Read Start
         ex_経由地数 = 0
         Do While Not parser.EndOfData()
-            ' Every row must have at least five fields, because T(4) is read unconditionally. A
+            ' Every row must have at least five fields, because row(4) is read unconditionally. A
             ' shorter row throws.
-            Dim T As String() = parser.ReadFields()
-            ex_識別用 = T(0)
+            Dim row As String() = parser.ReadFields()
+            ex_識別用 = row(0)
 
             ' A row whose first field is neither "0" nor "1" is a category row. It is not counted
             ' as a waypoint. It supplies the nb name only if it comes before the first waypoint,
             ' since the header is written once.
             If Not ex_識別用 = "0" And Not ex_識別用 = "1" Then
-                ex_カテゴリ名 = T(0)
+                ex_カテゴリ名 = row(0)
                 Continue Do
             End If
 
-            ex_スポット名 = T(1)
-            w_telメモ = T(2)
+            ex_スポット名 = row(1)
+            w_telメモ = row(2)
             ex_メモ = StrConv(w_telメモ, VbStrConv.Narrow, 0)
             ex_メモ = ex_メモ.Replace("@@", " @ ")
-            ex_緯度 = T(3)
-            ex_経度 = T(4)
+            ex_緯度 = row(3)
+            ex_経度 = row(4)
 
             ' Turns degree/minute notation into the comma-separated dms form declared in the
             ' format block. For example, "35度40分12.3" becomes "35,40,12.3".
@@ -189,135 +189,135 @@ Partial Public Class メニュー
 
                 buffer = "<?xml version=" & ControlChars.Quote & "1.0" & ControlChars.Quote & " encoding=" & ControlChars.Quote & "Shift_JIS" & ControlChars.Quote & "?>"
 
-                context.WriteLine(buffer)
+                sw.WriteLine(buffer)
 
                 buffer = "<poix_ex>"
-                context.WriteLine(buffer)
+                sw.WriteLine(buffer)
                 buffer = "  <poix>"
-                context.WriteLine(buffer)
+                sw.WriteLine(buffer)
                 buffer = "    <format>"
-                context.WriteLine(buffer)
+                sw.WriteLine(buffer)
                 buffer = "      <datum>tokyo</datum>"
-                context.WriteLine(buffer)
+                sw.WriteLine(buffer)
                 buffer = "      <unit>dms</unit>"
-                context.WriteLine(buffer)
+                sw.WriteLine(buffer)
                 buffer = "      <time></time>"
-                context.WriteLine(buffer)
+                sw.WriteLine(buffer)
                 buffer = "    </format>"
-                context.WriteLine(buffer)
+                sw.WriteLine(buffer)
                 buffer = "    <poi>"
-                context.WriteLine(buffer)
+                sw.WriteLine(buffer)
                 buffer = "      <point>"
-                context.WriteLine(buffer)
+                sw.WriteLine(buffer)
                 buffer = "        <pos>"
-                context.WriteLine(buffer)
+                sw.WriteLine(buffer)
                 buffer = "          <lon></lon>"
-                context.WriteLine(buffer)
+                sw.WriteLine(buffer)
                 buffer = "          <lat></lat>"
-                context.WriteLine(buffer)
+                sw.WriteLine(buffer)
                 buffer = "        </pos>"
-                context.WriteLine(buffer)
+                sw.WriteLine(buffer)
                 buffer = "      </point>"
-                context.WriteLine(buffer)
+                sw.WriteLine(buffer)
                 buffer = "      <name>"
-                context.WriteLine(buffer)
+                sw.WriteLine(buffer)
                 buffer = "        <nb>" + XML文字(ex_カテゴリ名) + "</nb>"
-                context.WriteLine(buffer)
+                sw.WriteLine(buffer)
                 buffer = "      </name>"
-                context.WriteLine(buffer)
+                sw.WriteLine(buffer)
                 buffer = "      <access>"
-                context.WriteLine(buffer)
+                sw.WriteLine(buffer)
                 buffer = "        <method></method>"
-                context.WriteLine(buffer)
+                sw.WriteLine(buffer)
                 buffer = "        <Ipoint>"
-                context.WriteLine(buffer)
+                sw.WriteLine(buffer)
                 buffer = "          <iclass></iclass>"
-                context.WriteLine(buffer)
+                sw.WriteLine(buffer)
                 buffer = "          <pos>"
-                context.WriteLine(buffer)
+                sw.WriteLine(buffer)
                 buffer = "            <lon></lon>"
-                context.WriteLine(buffer)
+                sw.WriteLine(buffer)
                 buffer = "            <lat></lat>"
-                context.WriteLine(buffer)
+                sw.WriteLine(buffer)
                 buffer = "              <name>"
-                context.WriteLine(buffer)
+                sw.WriteLine(buffer)
                 buffer = "                <nb></nb>"
-                context.WriteLine(buffer)
+                sw.WriteLine(buffer)
                 buffer = "              </name>"
-                context.WriteLine(buffer)
+                sw.WriteLine(buffer)
                 buffer = "          </pos>"
-                context.WriteLine(buffer)
+                sw.WriteLine(buffer)
                 buffer = "        </Ipoint>"
-                context.WriteLine(buffer)
+                sw.WriteLine(buffer)
                 buffer = "        <Tpoint>"
-                context.WriteLine(buffer)
+                sw.WriteLine(buffer)
                 buffer = "          <tclass></tclass>"
-                context.WriteLine(buffer)
+                sw.WriteLine(buffer)
                 buffer = "          <pos></pos>"
-                context.WriteLine(buffer)
+                sw.WriteLine(buffer)
                 buffer = "        </Tpoint>"
-                context.WriteLine(buffer)
+                sw.WriteLine(buffer)
                 buffer = "        <route>"
-                context.WriteLine(buffer)
+                sw.WriteLine(buffer)
                 buffer = "          <pol>"
-                context.WriteLine(buffer)
+                sw.WriteLine(buffer)
                 buffer = "            <pos>"
-                context.WriteLine(buffer)
-                ' The lon element comes before lat, so T(4) is written first even though it
-                ' follows T(3) in the CSV.
+                sw.WriteLine(buffer)
+                ' The lon element comes before lat, so row(4) is written first even though it
+                ' follows row(3) in the CSV.
                 buffer = "              <lon>" + ex_経度 + "</lon>"
-                context.WriteLine(buffer)
+                sw.WriteLine(buffer)
                 buffer = "              <lat>" + ex_緯度 + "</lat>"
-                context.WriteLine(buffer)
+                sw.WriteLine(buffer)
                 buffer = "              <name style=" + ControlChars.Quote + "formal" + ControlChars.Quote + ">"
-                context.WriteLine(buffer)
+                sw.WriteLine(buffer)
                 buffer = "                <nb>" + XML文字(ex_スポット名) + "</nb>"
-                context.WriteLine(buffer)
+                sw.WriteLine(buffer)
                 buffer = "              </name>"
-                context.WriteLine(buffer)
+                sw.WriteLine(buffer)
                 buffer = "            </pos>"
-                context.WriteLine(buffer)
+                sw.WriteLine(buffer)
             Else
                 buffer = "            <pos>"
-                context.WriteLine(buffer)
+                sw.WriteLine(buffer)
                 buffer = "              <lon>" + ex_経度 + "</lon>"
-                context.WriteLine(buffer)
+                sw.WriteLine(buffer)
                 buffer = "              <lat>" + ex_緯度 + "</lat>"
-                context.WriteLine(buffer)
+                sw.WriteLine(buffer)
                 buffer = "              <name style=" + ControlChars.Quote + "formal" + ControlChars.Quote + ">"
-                context.WriteLine(buffer)
+                sw.WriteLine(buffer)
                 buffer = "                <nb>" + XML文字(ex_スポット名) + "</nb>"
-                context.WriteLine(buffer)
+                sw.WriteLine(buffer)
                 buffer = "              </name>"
-                context.WriteLine(buffer)
+                sw.WriteLine(buffer)
                 buffer = "            </pos>"
-                context.WriteLine(buffer)
+                sw.WriteLine(buffer)
             End If
         Loop
         ' These closing tags pair with the opening tags written for the first waypoint.
         buffer = "          </pol>"
-        context.WriteLine(buffer)
+        sw.WriteLine(buffer)
         buffer = "        </route>"
-        context.WriteLine(buffer)
+        sw.WriteLine(buffer)
         buffer = "        <note attr=" + ControlChars.Quote + "schedule" + ControlChars.Quote + "></note>"
-        context.WriteLine(buffer)
+        sw.WriteLine(buffer)
         buffer = "      </access>"
-        context.WriteLine(buffer)
+        sw.WriteLine(buffer)
         buffer = "      <contact href=" + ControlChars.Quote + ControlChars.Quote + "></contact>"
-        context.WriteLine(buffer)
+        sw.WriteLine(buffer)
         buffer = "      <note></note>"
-        context.WriteLine(buffer)
+        sw.WriteLine(buffer)
         buffer = "      <category></category>"
-        context.WriteLine(buffer)
+        sw.WriteLine(buffer)
         buffer = "    </poi>"
-        context.WriteLine(buffer)
+        sw.WriteLine(buffer)
         buffer = "  </poix>"
-        context.WriteLine(buffer)
+        sw.WriteLine(buffer)
         buffer = "</poix_ex>"
-        context.WriteLine(buffer)
+        sw.WriteLine(buffer)
 
         parser.Close()
-        context.Close()
+        sw.Close()
     End Sub
 
     Private Sub google緯度経度_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles google緯度経度.Leave

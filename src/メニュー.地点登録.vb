@@ -310,11 +310,11 @@ Partial Public Class メニュー
         End If
 
         '文字コード
-        Dim Encoding As System.Text.Encoding = System.Text.Encoding.GetEncoding(932)      '（Shift-JIS）
+        Dim sjisEnc As System.Text.Encoding = System.Text.Encoding.GetEncoding(932)      '（Shift-JIS）
 
         ' True appends to an existing file rather than overwriting it, so saving twice to one name
         ' repeats earlier batches. Code page 932 writes Shift-JIS.
-        Dim sr As System.IO.StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(fileName, True, Encoding)
+        Dim sw As System.IO.StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(fileName, True, sjisEnc)
 
         For cnt As Integer = 1 To i_max
 
@@ -325,10 +325,10 @@ Partial Public Class メニュー
             buffer = buffer & spot(cnt, 4) & ","
             buffer = buffer & spot(cnt, 5)
 
-            sr.WriteLine(buffer)
+            sw.WriteLine(buffer)
 
         Next
-        sr.Close()
+        sw.Close()
 
         ret = MessageBox.Show("ファイルに出力しました。　　　　　　　　　　　　" & Environment.NewLine & Environment.NewLine _
                               & "出力先：" & fileName & Environment.NewLine, _

@@ -70,21 +70,21 @@ Module 共通処理
     ''' Narrowing first lets full-width parentheses count; returns 有り only when both are found.
     ''' </summary>
     Public Function 方向有無(ByVal wk_道路 As String) As String
-        Dim w_vbyte As Integer = 0
-        Dim w_hbyte As Integer = 0
+        Dim w_閉じ括弧 As Integer = 0
+        Dim w_開き括弧 As Integer = 0
         Dim r_方向 As String = ""
 
 
         '文字列を変換（半角変換）
         wk_道路 = StrConv(wk_道路, vbNarrow)
 
-        w_hbyte = wk_道路.IndexOf("(")
+        w_開き括弧 = wk_道路.IndexOf("(")
 
 
-        w_vbyte = wk_道路.IndexOf(")")
+        w_閉じ括弧 = wk_道路.IndexOf(")")
 
 
-        If w_hbyte >= 0 And w_vbyte >= 0 Then
+        If w_開き括弧 >= 0 And w_閉じ括弧 >= 0 Then
 
             r_方向 = "有り"
 
@@ -101,21 +101,21 @@ Module 共通処理
     ''' ")" before "(" gives a negative length and Substring throws.
     ''' </summary>
     Public Function 方向(ByVal wk_道路 As String) As String
-        Dim w_vbyte As Integer = 0
-        Dim w_hbyte As Integer = 0
+        Dim w_閉じ括弧 As Integer = 0
+        Dim w_開き括弧 As Integer = 0
         Dim r_長さ As Integer = 0
         Dim r_方向 As String = ""
 
 
-        w_hbyte = wk_道路.IndexOf("(")
+        w_開き括弧 = wk_道路.IndexOf("(")
 
-        w_vbyte = wk_道路.IndexOf(")")
+        w_閉じ括弧 = wk_道路.IndexOf(")")
 
-        If w_hbyte >= 0 And w_vbyte >= 0 Then
+        If w_開き括弧 >= 0 And w_閉じ括弧 >= 0 Then
 
-            r_長さ = w_vbyte - w_hbyte - 1
+            r_長さ = w_閉じ括弧 - w_開き括弧 - 1
 
-            r_方向 = wk_道路.Substring(w_hbyte + 1, r_長さ)
+            r_方向 = wk_道路.Substring(w_開き括弧 + 1, r_長さ)
 
         Else
 
