@@ -331,9 +331,7 @@ Partial Public Class メニュー
                     ob_経度 = ob_経度.Replace("度"c, ","c)
                     ob_経度 = ob_経度.Replace("分"c, ","c)
                     If ctrl = "off" Then
-                        ' Any value other than "off" stops the header being written again, so the
-                        ' capital "On" here works the same as "on".
-                        ctrl = "On"
+                        ctrl = "on"
                         buffer = "<?xml version=""1.0"" encoding=""Shift_JIS""?>"
                         sw.WriteLine(buffer)
                         buffer = "<poix_ex>"
